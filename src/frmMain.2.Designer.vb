@@ -1,0 +1,65 @@
+Partial Class frmMain
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Friend WithEvents InfoFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+	Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+	Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+	Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+	Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+	Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+	Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+	Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuFileOpen As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuFileClose As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuFileSave As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuFileSaveAs As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuToolsOptions As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents mnuHelpAbout As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents infoLabel_3 As System.Windows.Forms.TextBox
+	Friend WithEvents ProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents CmdStore As System.Windows.Forms.Button
+    Friend WithEvents CmdLoad As System.Windows.Forms.Button
+	Friend WithEvents CmdConnect As System.Windows.Forms.Button
+	Friend WithEvents CmdInit As System.Windows.Forms.Button
+	Friend WithEvents MotorFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents OrgFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents RunFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents EmgStopFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents LSSetupFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents JogFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents ComFlowFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents ComSpeedFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents JDialFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents ExtLSFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents PowerUpFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents LSFrame_1 As System.Windows.Forms.GroupBox
+	Friend WithEvents LSFrame_0 As System.Windows.Forms.GroupBox
+    Friend WithEvents DefJOGSpeedFrame As System.Windows.Forms.GroupBox
+    Friend WithEvents DefORGSpeedFrame As System.Windows.Forms.GroupBox
+	Friend WithEvents DefSpeedFrame As System.Windows.Forms.GroupBox
+    Friend WithEvents MotorCmd_2 As System.Windows.Forms.Button
+	Friend WithEvents MotorCmd_1 As System.Windows.Forms.Button
+	Friend WithEvents MotorCmd_0 As System.Windows.Forms.Button
+	Friend WithEvents Label9 As System.Windows.Forms.Label
+	Friend WithEvents Label8 As System.Windows.Forms.Label
+	Friend WithEvents MotorLabel_1 As System.Windows.Forms.Label
+	Friend WithEvents MotorLabel_0 As System.Windows.Forms.Label
+	Friend WithEvents MotorInfo_1 As System.Windows.Forms.TextBox
+	Friend WithEvents MotorInfo_0 As System.Windows.Forms.TextBox
+	Friend WithEvents OrgOffsetText As System.Windows.Forms.TextBox
+	Friend WithEvents OrgLabel_0 As System.Windows.Forms.Label
+	Friend WithEvents OrgModeOption_1 As System.Windows.Forms.RadioButton
+	Friend WithEvents OrgModeOption_0 As System.Windows.Forms.RadioButton
+	Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+	Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+	Friend WithEvents Label11 As System.Windows.Forms.Label
+	Friend WithEvents JogSpeedText As System.Windows.Forms.TextBox
+	Friend WithEvents JogLabel_0 As System.Windows.Forms.Label
+	Friend WithEvents JogCheck As System.Windows.Forms.CheckBox
+	Friend WithEvents LSOption_3 As System.Windows.Forms.RadioButton
+#End Region 
+End Class

@@ -1,0 +1,59 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナで生成されたコード "
+    Friend WithEvents LSOption_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents LSOption_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents LSOption_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents EmgPowerCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents ComSpeedOption_3 As System.Windows.Forms.RadioButton
+    Friend WithEvents ComSpeedOption_2 As System.Windows.Forms.RadioButton
+    Friend WithEvents ComSpeedOption_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ComSpeedOption_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents ComFlowCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents ExtJDialCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents ExtLSCheck_1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ExtLSCheck_0 As System.Windows.Forms.CheckBox
+    Friend WithEvents AutoPowerCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents PowerUpCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents ExtJdialLabel_1 As System.Windows.Forms.Label
+    Friend WithEvents ExtJDialPulse As System.Windows.Forms.TextBox
+    Friend WithEvents ExtJdialLabel_0 As System.Windows.Forms.Label
+    Friend WithEvents DefJOGSpeedLabel_2 As System.Windows.Forms.Label
+    Friend WithEvents DefJOGSpeedLabel_1 As System.Windows.Forms.Label
+    Friend WithEvents DefJOGSpeedLabel_0 As System.Windows.Forms.Label
+    Friend WithEvents OrgSpeedLabel_2 As System.Windows.Forms.Label
+    Friend WithEvents OrgSpeedLabel_1 As System.Windows.Forms.Label
+    Friend WithEvents OrgSpeedLabel_0 As System.Windows.Forms.Label
+    Friend WithEvents DefSpeedLabel_2 As System.Windows.Forms.Label
+    Friend WithEvents DefSpeedLabel_1 As System.Windows.Forms.Label
+    Friend WithEvents DefSpeedLabel_0 As System.Windows.Forms.Label
+    Friend WithEvents DefSpeedText_2 As System.Windows.Forms.TextBox
+    Friend WithEvents DefSpeedText_1 As System.Windows.Forms.TextBox
+    Friend WithEvents DefSpeedText_0 As System.Windows.Forms.TextBox
+    Friend WithEvents OrgSpeedText_2 As System.Windows.Forms.TextBox
+    Friend WithEvents OrgSpeedText_1 As System.Windows.Forms.TextBox
+    Friend WithEvents OrgSpeedText_0 As System.Windows.Forms.TextBox
+    Friend WithEvents DefJOGSpeedText_2 As System.Windows.Forms.TextBox
+    Friend WithEvents DefJOGSpeedText_1 As System.Windows.Forms.TextBox
+    Friend WithEvents DefJOGSpeedText_0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents SplitOption_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents SplitOption_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents DirOption_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents DirOption_0 As System.Windows.Forms.RadioButton
+    Friend WithEvents StageMode_1 As System.Windows.Forms.RadioButton
+#End Region
+End Class
