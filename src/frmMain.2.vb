@@ -21,6 +21,9 @@ Partial Public Class frmMain
             Call SetEnglishScreen()
         End If
 		
+        'ようこそメッセージ
+        Call DispStatusMsg(0)
+		
     End Sub
 
 
