@@ -13,14 +13,14 @@ Module FileModule
         ''' FilePut and FileGet write and read each Byte() in full, so its length sets the bytes on
         ''' disk and must equal the size in its comment before any save or load.
         ''' </summary>
-        Dim sIDMsg As Byte()        ' 5 Byte ID Message
+        Dim sIDMsg As Byte()        ' 6 Byte ID Message
         Dim dCreateDate As Date     ' (8Byte)
         Dim dUpDate As Date         ' (8Byte)
         Dim iVerMaj As Int16        ' (2Byte)
         Dim iVerMin As Int16        ' (2Byte)
         Dim sPATSerial As Byte()    ' 10 Byte PATS/N
         Dim sComment As Byte()      ' 64Byte 半角　補足コメント
-        Dim cRSV As Byte()          ' 22byte 予備
+        Dim cRSV As Byte()          ' 27byte 予備
         ' 128 Byte
     End Structure
     Public rHeader As PATFileHeader
@@ -61,7 +61,7 @@ Module FileModule
         Dim iStopCurrent As Int16 'モータの停止時の電流値 2byte
         Dim iChgTime As Int16 'モータ電流切替え時間 2byte
         Dim bStageMode As Boolean ' 2byte
-        Dim cRSV As Byte()      '20Byte
+        Dim cRSV As Byte()      '10Byte
         ' 32Byte
     End Structure
     Public rStageCfg As StageConfig
@@ -76,7 +76,7 @@ Module FileModule
         'エラーの場合Falseを返す
         On Error Resume Next
         'エラーチェック用
-        Dim myfile As Object
+        Dim myfile As Integer
         Dim myExistFile As Boolean
         Dim i As Integer
         Dim st As String
@@ -112,7 +112,7 @@ Module FileModule
             rHeader.sComment(i) = CByte(Asc(" "))
         Next i
         '予備もクリア
-        For i = 0 To 21
+        For i = 0 To 26
             rHeader.cRSV(i) = 0
         Next i
 
@@ -269,7 +269,7 @@ Module FileModule
 
         Dim myExistFile As Boolean
         'ファイルオープン
-        Dim myfile As Object
+        Dim myfile As Integer
         myfile = FreeFile()
         myExistFile = True
 
