@@ -185,23 +185,24 @@ Partial Public Class frmMain
 
         '端点センサータイプ
         Dim i As Short
-        ' Both passes set every limit-sensor control, so the state left on screen is decided by
-        ' iPATLSMode(1) alone. If index 0 is -1 but index 1 is not, both frames end up enabled
-        ' again.
+        ' Each pass sets the frame of its own index: 0 is LS(+), 1 is LS(-).
         For i = 0 To 1
             '外部が拡張時
             If iPATLSMode(i) = -1 Then
-                LSFrame_0.Enabled = False
-                LSOption_0.Enabled = False
-                LSOption_1.Enabled = False
-                LSOption_0.Checked = True
-                LSOption_1.Checked = False
-                LSFrame_1.Enabled = False
-                LSOption_2.Enabled = False
-                LSOption_3.Enabled = False
-                LSOption_2.Checked = True
-                LSOption_3.Checked = False
-            Else '通常モード
+                If i = 0 Then
+                    LSFrame_0.Enabled = False
+                    LSOption_0.Enabled = False
+                    LSOption_1.Enabled = False
+                    LSOption_0.Checked = True
+                    LSOption_1.Checked = False
+                Else
+                    LSFrame_1.Enabled = False
+                    LSOption_2.Enabled = False
+                    LSOption_3.Enabled = False
+                    LSOption_2.Checked = True
+                    LSOption_3.Checked = False
+                End If
+            ElseIf i = 0 Then '通常モード
                 LSFrame_0.Enabled = True
                 LSOption_0.Enabled = True
                 LSOption_1.Enabled = True
@@ -214,6 +215,7 @@ Partial Public Class frmMain
                     LSOption_0.Checked = False
                     LSOption_1.Checked = True
                 End If
+            Else
                 LSFrame_1.Enabled = True
                 LSOption_2.Enabled = True
                 LSOption_3.Enabled = True

@@ -155,27 +155,47 @@ Partial Public Class frmMain
 	End Sub
 	
 	Private Sub ExtLSCheck_0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExtLSCheck_0.Click
-		LSFrame_0.Enabled = False
-		LSOption_0.Enabled = False
-		LSOption_1.Enabled = False
-		
-		' Setting Checked in code raises no Click, so iPATLSMode(0) stays -1, a value the LSOption
-		' handlers never write.
-		LSOption_0.Checked = True
-		LSOption_1.Checked = False
-		iPATLSMode(0) = -1
+		If ExtLSCheck_0.Checked = False Then
+			LSFrame_0.Enabled = False
+			LSOption_0.Enabled = False
+			LSOption_1.Enabled = False
+			
+			' Setting Checked in code raises no Click, so iPATLSMode(0) stays -1, a value the LSOption
+			' handlers never write.
+			LSOption_0.Checked = True
+			LSOption_1.Checked = False
+			iPATLSMode(0) = -1
+		Else
+			LSFrame_0.Enabled = True
+			LSOption_0.Enabled = True
+			LSOption_1.Enabled = True
+			
+			LSOption_0.Checked = True
+			LSOption_1.Checked = False
+			iPATLSMode(0) = 0
+		End If
 	End Sub
 	
 	Private Sub ExtLSCheck_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExtLSCheck_1.Click
-		LSFrame_1.Enabled = True
-		LSOption_2.Enabled = True
-		LSOption_3.Enabled = True
-		
-		' LSOption_2_Click does not run when Checked is set in code, so the 0 it would store is
-		' written here directly.
-		LSOption_2.Checked = True
-		LSOption_3.Checked = False
-		iPATLSMode(1) = 0
+		If ExtLSCheck_1.Checked = False Then
+			LSFrame_1.Enabled = False
+			LSOption_2.Enabled = False
+			LSOption_3.Enabled = False
+			
+			LSOption_2.Checked = True
+			LSOption_3.Checked = False
+			iPATLSMode(1) = -1
+		Else
+			LSFrame_1.Enabled = True
+			LSOption_2.Enabled = True
+			LSOption_3.Enabled = True
+			
+			' LSOption_2_Click does not run when Checked is set in code, so the 0 it would store is
+			' written here directly.
+			LSOption_2.Checked = True
+			LSOption_3.Checked = False
+			iPATLSMode(1) = 0
+		End If
 	End Sub
 	
 	Private Sub ExtJDialCheck_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExtJDialCheck.Click
