@@ -16,8 +16,6 @@ Partial Public Class frmMain
 		
 		'英語モードか？
         If iLangMode = ENUM_LANG_ENG Then
-            ' This must run after SetMainForm, because SetMainForm writes a Japanese title to
-            ' TabPage5 that this replaces.
             Call SetEnglishScreen()
         End If
 		
@@ -322,7 +320,9 @@ Partial Public Class frmMain
 
         ''''''拡張パラメータ用の設定のため機能は使用していない
         '日本語
-        TabPage5.Text = "基本設定３"
+        If iLangMode = ENUM_LANG_JPN Then
+            TabPage5.Text = "基本設定３"
+        End If
 
     End Sub
 
