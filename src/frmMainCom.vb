@@ -49,12 +49,8 @@ Partial Public Class frmMain
         Dim sData() As String = Split(SendPAT("?:P"), ",")
         Dim lVal(27) As Long
         Dim i As Integer
-        If UBound(sData) <> 27 Then
-            Call ComErrorMsg("設定値を読み込めませんでした。", "Cannot load config data.")
-            Return False
-        End If
         For i = 0 To 27
-            If Not Long.TryParse(sData(i), lVal(i)) Then
+            If UBound(sData) <> 27 OrElse Not Long.TryParse(sData(i), lVal(i)) Then
                 Call ComErrorMsg("設定値を読み込めませんでした。", "Cannot load config data.")
                 Return False
             End If
