@@ -54,14 +54,16 @@ Partial Public Class frmMain
 		bAvailable = False
 		' The range is checked on the raw entry, before it is rounded to hundreds, so the 100 to
 		' 30000 bounds apply to what was typed.
-		lTempVal = CLng(JogSpeedText.Text)
-		If lTempVal >= 100 And lTempVal <= 30000 Then
-			' "/" on Long yields a Double, and assigning it back rounds to nearest with ties to
-			' even, so these two lines round to a multiple of 100: 149 -> 100, 150 -> 200, 250 ->
-			' 200, 29960 -> 30000.
-			lTempVal = lTempVal / 100
-			lTempVal = lTempVal * 100
-			bAvailable = True
+		If IsNumeric(JogSpeedText.Text) Then
+			lTempVal = CLng(JogSpeedText.Text)
+			If lTempVal >= 100 And lTempVal <= 30000 Then
+				' "/" on Long yields a Double, and assigning it back rounds to nearest with ties to
+				' even, so these two lines round to a multiple of 100: 149 -> 100, 150 -> 200, 250 ->
+				' 200, 29960 -> 30000.
+				lTempVal = lTempVal / 100
+				lTempVal = lTempVal * 100
+				bAvailable = True
+			End If
 		End If
 		
 		If bAvailable = True Then
@@ -124,10 +126,12 @@ Partial Public Class frmMain
 		Dim lTempVal As Long
 		
 		bAvailable = False
-		lTempVal = CLng(OrgOffsetText.Text)
-		' Inclusive range; an entry outside it keeps the old offset.
-		If lTempVal >= 0 And lTempVal <= 16777215 Then
-			bAvailable = True
+		If IsNumeric(OrgOffsetText.Text) Then
+			lTempVal = CLng(OrgOffsetText.Text)
+			' Inclusive range; an entry outside it keeps the old offset.
+			If lTempVal >= 0 And lTempVal <= 16777215 Then
+				bAvailable = True
+			End If
 		End If
 		
 		If bAvailable = True Then
@@ -215,11 +219,13 @@ Partial Public Class frmMain
 	Private Sub ExtJDialPulse_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ExtJDialPulse.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(ExtJDialPulse.Text)
-		' Both bounds are exclusive: 1 to 9999 is accepted, anything else keeps the prior pulse
-		' count.
-		If lTempVal > 0 And lTempVal < 10000 Then
-			iPATJDialPulse = lTempVal
+		If IsNumeric(ExtJDialPulse.Text) Then
+			lTempVal = CLng(ExtJDialPulse.Text)
+			' Both bounds are exclusive: 1 to 9999 is accepted, anything else keeps the prior pulse
+			' count.
+			If lTempVal > 0 And lTempVal < 10000 Then
+				iPATJDialPulse = lTempVal
+			End If
 		End If
 		ExtJDialPulse.Text = Format(iPATJDialPulse, "###0")
 	End Sub
@@ -227,93 +233,109 @@ Partial Public Class frmMain
 	Private Sub DefSpeedText_0_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DefSpeedText_0.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(DefSpeedText_0.Text)
-		' Here rounding happens before the range check, so 50 rounds to 0 and is rejected, while
-		' 30049 rounds to 30000 and is accepted.
-		lTempVal = lTempVal / 100
-		lTempVal = lTempVal * 100
+		If IsNumeric(DefSpeedText_0.Text) Then
+			lTempVal = CLng(DefSpeedText_0.Text)
+			' Here rounding happens before the range check, so 50 rounds to 0 and is rejected, while
+			' 30049 rounds to 30000 and is accepted.
+			lTempVal = lTempVal / 100
+			lTempVal = lTempVal * 100
 		
-		' The min may not exceed the current max; to move the range above the old max, enter the
-		' new max first.
-		If lTempVal >= 100 And lTempVal <= lPATDefSpeedMax Then lPATDefSpeedMin = lTempVal
+			' The min may not exceed the current max; to move the range above the old max, enter the
+			' new max first.
+			If lTempVal >= 100 And lTempVal <= lPATDefSpeedMax Then lPATDefSpeedMin = lTempVal
+		End If
 		DefSpeedText_0.Text = Format(lPATDefSpeedMin, "####0")
 	End Sub
 	
 	Private Sub DefSpeedText_1_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DefSpeedText_1.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(DefSpeedText_1.Text)
-		lTempVal = lTempVal / 100
-		lTempVal = lTempVal * 100
+		If IsNumeric(DefSpeedText_1.Text) Then
+			lTempVal = CLng(DefSpeedText_1.Text)
+			lTempVal = lTempVal / 100
+			lTempVal = lTempVal * 100
 		
-		' The max may not fall below the current min; to lower the range below the old min, enter
-		' the new min first.
-		If lTempVal >= lPATDefSpeedMin And lTempVal <= 30000 Then lPATDefSpeedMax = lTempVal
+			' The max may not fall below the current min; to lower the range below the old min, enter
+			' the new min first.
+			If lTempVal >= lPATDefSpeedMin And lTempVal <= 30000 Then lPATDefSpeedMax = lTempVal
+		End If
 		DefSpeedText_1.Text = Format(lPATDefSpeedMax, "####0")
 	End Sub
 	
 	Private Sub DefSpeedText_2_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DefSpeedText_2.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(DefSpeedText_2.Text)
-		' Acceleration time is accepted from 0 to 1000 inclusive; other entries keep the prior
-		' value.
-		If lTempVal >= 0 And lTempVal <= 1000 Then iPATDefSpeedTime = lTempVal
+		If IsNumeric(DefSpeedText_2.Text) Then
+			lTempVal = CLng(DefSpeedText_2.Text)
+			' Acceleration time is accepted from 0 to 1000 inclusive; other entries keep the prior
+			' value.
+			If lTempVal >= 0 And lTempVal <= 1000 Then iPATDefSpeedTime = lTempVal
+		End If
 		DefSpeedText_2.Text = Format(iPATDefSpeedTime, "###0")
 	End Sub
 	
 	Private Sub OrgSpeedText_0_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OrgSpeedText_0.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(OrgSpeedText_0.Text)
-		lTempVal = lTempVal / 100
-		lTempVal = lTempVal * 100
+		If IsNumeric(OrgSpeedText_0.Text) Then
+			lTempVal = CLng(OrgSpeedText_0.Text)
+			lTempVal = lTempVal / 100
+			lTempVal = lTempVal * 100
 		
-		If lTempVal >= 100 And lTempVal <= lPATORGSpeedMax Then lPATORGSpeedMin = lTempVal
+			If lTempVal >= 100 And lTempVal <= lPATORGSpeedMax Then lPATORGSpeedMin = lTempVal
+		End If
 		OrgSpeedText_0.Text = Format(lPATORGSpeedMin, "####0")
 	End Sub
 	
 	Private Sub OrgSpeedText_1_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OrgSpeedText_1.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(OrgSpeedText_1.Text)
-		lTempVal = lTempVal / 100
-		lTempVal = lTempVal * 100
+		If IsNumeric(OrgSpeedText_1.Text) Then
+			lTempVal = CLng(OrgSpeedText_1.Text)
+			lTempVal = lTempVal / 100
+			lTempVal = lTempVal * 100
 		
-		If lTempVal >= lPATORGSpeedMin And lTempVal <= 30000 Then lPATORGSpeedMax = lTempVal
+			If lTempVal >= lPATORGSpeedMin And lTempVal <= 30000 Then lPATORGSpeedMax = lTempVal
+		End If
 		OrgSpeedText_1.Text = Format(lPATORGSpeedMax, "####0")
 	End Sub
 	
 	Private Sub OrgSpeedText_2_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OrgSpeedText_2.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(OrgSpeedText_2.Text)
-		If lTempVal >= 0 And lTempVal <= 1000 Then iPATORGSpeedTime = lTempVal
+		If IsNumeric(OrgSpeedText_2.Text) Then
+			lTempVal = CLng(OrgSpeedText_2.Text)
+			If lTempVal >= 0 And lTempVal <= 1000 Then iPATORGSpeedTime = lTempVal
+		End If
 		OrgSpeedText_2.Text = Format(iPATORGSpeedTime, "###0")
 	End Sub
 	
 	Private Sub DefJOGSpeedText_0_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DefJOGSpeedText_0.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(DefJOGSpeedText_0.Text)
-		lTempVal = lTempVal / 100
-		lTempVal = lTempVal * 100
+		If IsNumeric(DefJOGSpeedText_0.Text) Then
+			lTempVal = CLng(DefJOGSpeedText_0.Text)
+			lTempVal = lTempVal / 100
+			lTempVal = lTempVal * 100
 		
-		If lTempVal >= 100 And lTempVal <= lPATJOGSpeedMax Then lPATJOGSpeedMin = lTempVal
+			If lTempVal >= 100 And lTempVal <= lPATJOGSpeedMax Then lPATJOGSpeedMin = lTempVal
+		End If
 		DefJOGSpeedText_0.Text = Format(lPATJOGSpeedMin, "####0")
 	End Sub
 	
 	Private Sub DefJOGSpeedText_1_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DefJOGSpeedText_1.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(DefJOGSpeedText_1.Text)
-		lTempVal = lTempVal / 100
-		lTempVal = lTempVal * 100
+		If IsNumeric(DefJOGSpeedText_1.Text) Then
+			lTempVal = CLng(DefJOGSpeedText_1.Text)
+			lTempVal = lTempVal / 100
+			lTempVal = lTempVal * 100
 		
-		If lTempVal >= lPATJOGSpeedMin And lTempVal <= 30000 Then
-			lPATJOGSpeedMax = lTempVal
-			' Keeps JogSpeedText showing the jog max, matching what JogSpeedText_LostFocus writes.
-			JogSpeedText.Text = Format(lTempVal, "####0")
+			If lTempVal >= lPATJOGSpeedMin And lTempVal <= 30000 Then
+				lPATJOGSpeedMax = lTempVal
+				' Keeps JogSpeedText showing the jog max, matching what JogSpeedText_LostFocus writes.
+				JogSpeedText.Text = Format(lTempVal, "####0")
+			End If
 		End If
 		DefJOGSpeedText_1.Text = Format(lPATJOGSpeedMax, "####0")
 	End Sub
@@ -321,8 +343,10 @@ Partial Public Class frmMain
 	Private Sub DefJOGSpeedText_2_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DefJOGSpeedText_2.LostFocus
 		Dim lTempVal As Long
 		
-		lTempVal = CLng(DefJOGSpeedText_2.Text)
-		If lTempVal >= 0 And lTempVal <= 1000 Then iPATJOGSpeedTime = lTempVal
+		If IsNumeric(DefJOGSpeedText_2.Text) Then
+			lTempVal = CLng(DefJOGSpeedText_2.Text)
+			If lTempVal >= 0 And lTempVal <= 1000 Then iPATJOGSpeedTime = lTempVal
+		End If
 		DefJOGSpeedText_2.Text = Format(iPATJOGSpeedTime, "###0")
 	End Sub
 	

@@ -33,6 +33,10 @@ Public Class RulesTests
             Assert.Equal("1", Enter(f.ExtJDialPulse, "10000"))
             Assert.Equal("9999", Enter(f.ExtJDialPulse, "9999"))
             Assert.Equal("9999", Enter(f.ExtJDialPulse, "0"))
+            Assert.Equal("9999", Enter(f.ExtJDialPulse, ""))
+            Assert.Equal("16777215", Enter(f.OrgOffsetText, "abc"))
+            Assert.Equal("500", Enter(f.DefSpeedText_0, ""))
+            Assert.Equal("500", Enter(f.JogSpeedText, "x"))
         End Using
     End Sub
 
