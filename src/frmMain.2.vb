@@ -516,7 +516,7 @@ Partial Public Class frmMain
                 End If
             Else
                 'シリアル通信のクローズ
-                Call QuitCom()
+                Call PATDisconnect()
             End If
         Else
             'パットとの接続をクローズする
