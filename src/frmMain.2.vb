@@ -785,6 +785,9 @@ Partial Public Class frmMain
             mnuFileClose.Enabled = True
             mnuFileSave.Enabled = True
             Call DispStatusMsg(6)
+        Else
+            ' A file that failed to load is not kept as the current file, so Save cannot write to it.
+            Call mnuFileClose_Click(sender, e)
         End If
 
     End Sub

@@ -60,10 +60,12 @@ Public Class FileJobsTests
         Dim path = TempGsc()
         IO.File.WriteAllBytes(path, Enumerable.Repeat(CByte(AscW("X")), 256).ToArray())
         Using f = OpenMain()
+            Modals(Sub() f.mnuFileSaveAs.PerformClick(), FileName(TempGsc()))
             Assert.Equal({"OPEN", "Load GSC-01 config file"}, Modals(Sub() f.mnuFileOpen.PerformClick(), FileName(path)))
             Assert.Equal("5000", f.DefSpeedText_1.Text)
             Assert.Equal(5000, lPATDefSpeedMax)
-            Assert.Equal("Welcome GSC-01 configuration.", f.ToolStripStatusLabel1.Text)
+            Assert.Equal("Store complete config data for file.", f.ToolStripStatusLabel1.Text)
+            Assert.False(f.mnuFileSave.Enabled)
         End Using
     End Sub
 
