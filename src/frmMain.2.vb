@@ -30,8 +30,8 @@ Partial Public Class frmMain
         If Not bExtMode Then
             '拡張モードでないとき
             If e.TabPageIndex = 4 Then '拡張タブか
-                ' Index 4 is the page titled "BASIC 3/3" in English. Reordering the tab pages
-                ' changes which page is blocked.
+                ' Index 4 is TabPage4, the untitled page (TabPage5 sits at index 2). Reordering the
+                ' tab pages changes which page is blocked.
                 e.Cancel = True '拡張タブが選択されたときイベントキャンセル
             End If
         End If

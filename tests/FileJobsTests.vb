@@ -32,6 +32,8 @@ Public Class FileJobsTests
             f.CmdInit.PerformClick()
             Assert.Equal({"OPEN"}, Modals(Sub() f.mnuFileOpen.PerformClick(), FileName(path)))
             Assert.Equal(saved, AllSettings())
+            Assert.Equal("0000000000", Text.Encoding.ASCII.GetString(rHeader.sPATSerial))
+            Assert.InRange(rHeader.dCreateDate, Now.AddMinutes(-1), Now)
             Assert.Equal("9000", f.DefSpeedText_1.Text)
             Assert.True(f.StageMode_1.Checked And f.DirOption_1.Checked And f.SplitOption_1.Checked And f.LSOption_1.Checked)
             Assert.Equal("Load complete config data from file.", f.ToolStripStatusLabel1.Text)
