@@ -3,9 +3,6 @@ Option Explicit On
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 
-#Region "Windows フォーム デザイナ で生成されたコード "
-#End Region 
-	
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		
         '共通変数の初期化

@@ -1,9 +1,6 @@
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 	
-#Region "Windows Form Designer generated code "
-#End Region 
-	
 	' GSC-01 Configuration
 	Private Sub ComSpeedOption_2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ComSpeedOption_2.Click
 		iPATSIOSpeed = 2
