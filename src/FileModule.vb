@@ -236,7 +236,7 @@ Module FileModule
         End If
 
         'ファイルクローズ
-        FileClose(CInt(myfile))
+        FileClose(myfile)
 
         If Err.Number <> 0 Then
             Err.Clear()
@@ -348,7 +348,7 @@ Module FileModule
         End If
 
         'ファイルクローズ
-        FileClose(CInt(myfile))
+        FileClose(myfile)
 
         If Err.Number <> 0 Then
             Err.Clear()
@@ -411,7 +411,7 @@ Module FileModule
 
         Dim myExistFile As Boolean
         'ファイルオープン
-        Dim myfile As Object
+        Dim myfile As Integer
         myfile = FreeFile()
 
         'ファイルオープン
@@ -420,7 +420,7 @@ Module FileModule
             myExistFile = False
         Else
             'ファイルクローズ
-            FileClose(CInt(myfile))
+            FileClose(myfile)
             myExistFile = True
         End If
 
@@ -438,16 +438,16 @@ Module FileModule
             cnt = 0
             ' False, False reads the array as fixed size with no descriptor, filling exactly its
             ' current length from position 1.
-            FileGet(CInt(myfile), rHeader.sIDMsg, 1, False, False)
-            FileGet(CInt(myfile), cnt, 7)
-            FileGet(CInt(myfile), rHeader.dCreateDate, 8)
-            FileGet(CInt(myfile), rHeader.dUpDate, 16)
-            FileGet(CInt(myfile), rHeader.iVerMaj, 24)
-            FileGet(CInt(myfile), rHeader.iVerMin, 26)
-            FileGet(CInt(myfile), rHeader.sPATSerial, 28, False, False)
+            FileGet(myfile, rHeader.sIDMsg, 1, False, False)
+            FileGet(myfile, cnt, 7)
+            FileGet(myfile, rHeader.dCreateDate, 8)
+            FileGet(myfile, rHeader.dUpDate, 16)
+            FileGet(myfile, rHeader.iVerMaj, 24)
+            FileGet(myfile, rHeader.iVerMin, 26)
+            FileGet(myfile, rHeader.sPATSerial, 28, False, False)
             ' Record number -1 continues from the current file position, right after the serial.
-            FileGet(CInt(myfile), rHeader.sComment, -1, False, False)
-            FileGet(CInt(myfile), rHeader.cRSV, -1, False, False)
+            FileGet(myfile, rHeader.sComment, -1, False, False)
+            FileGet(myfile, rHeader.cRSV, -1, False, False)
 
             If Err.Number <> 0 Then
                 myExistFile = False
@@ -475,27 +475,27 @@ Module FileModule
             ' Position 129 is 1 + HeaderLen, as positions are 1-based; the reads after it take no
             ' position and follow in write order: three speed sets of 4+4+2 bytes (30), nine
             ' 2-byte fields (18), then 48 reserved bytes, 96 in all.
-            FileGet(CInt(myfile), rPATCfg.lPATDefSpeedMin, 129)
-            FileGet(CInt(myfile), rPATCfg.lPATDefSpeedMax)
-            FileGet(CInt(myfile), rPATCfg.iPATDefSpeedTime)
-            FileGet(CInt(myfile), rPATCfg.lPATORGSpeedMin)
-            FileGet(CInt(myfile), rPATCfg.lPATORGSpeedMax)
-            FileGet(CInt(myfile), rPATCfg.iPATORGSpeedTime)
-            FileGet(CInt(myfile), rPATCfg.lPATJOGSpeedMin)
-            FileGet(CInt(myfile), rPATCfg.lPATJOGSpeedMax)
-            FileGet(CInt(myfile), rPATCfg.iPATJOGSpeedTime)
+            FileGet(myfile, rPATCfg.lPATDefSpeedMin, 129)
+            FileGet(myfile, rPATCfg.lPATDefSpeedMax)
+            FileGet(myfile, rPATCfg.iPATDefSpeedTime)
+            FileGet(myfile, rPATCfg.lPATORGSpeedMin)
+            FileGet(myfile, rPATCfg.lPATORGSpeedMax)
+            FileGet(myfile, rPATCfg.iPATORGSpeedTime)
+            FileGet(myfile, rPATCfg.lPATJOGSpeedMin)
+            FileGet(myfile, rPATCfg.lPATJOGSpeedMax)
+            FileGet(myfile, rPATCfg.iPATJOGSpeedTime)
             ' A Boolean read takes two bytes and any nonzero value reads as True, so the -1
             ' written by CShort(True) comes back as True.
-            FileGet(CInt(myfile), rPATCfg.bPATStartPower)
-            FileGet(CInt(myfile), rPATCfg.bPATAutoPower)
-            FileGet(CInt(myfile), rPATCfg.bPATEMGStopMode)
-            FileGet(CInt(myfile), rPATCfg.bPATExtJOGMode)
-            FileGet(CInt(myfile), rPATCfg.bPATAutoCfgMode)
-            FileGet(CInt(myfile), rPATCfg.iSIOSpeed)
-            FileGet(CInt(myfile), rPATCfg.bSIOFlow)
-            FileGet(CInt(myfile), rPATCfg.bPATJDialMode)
-            FileGet(CInt(myfile), rPATCfg.iPATJDialPulse)
-            FileGet(CInt(myfile), rPATCfg.cRSV, -1, False, False)
+            FileGet(myfile, rPATCfg.bPATStartPower)
+            FileGet(myfile, rPATCfg.bPATAutoPower)
+            FileGet(myfile, rPATCfg.bPATEMGStopMode)
+            FileGet(myfile, rPATCfg.bPATExtJOGMode)
+            FileGet(myfile, rPATCfg.bPATAutoCfgMode)
+            FileGet(myfile, rPATCfg.iSIOSpeed)
+            FileGet(myfile, rPATCfg.bSIOFlow)
+            FileGet(myfile, rPATCfg.bPATJDialMode)
+            FileGet(myfile, rPATCfg.iPATJDialPulse)
+            FileGet(myfile, rPATCfg.cRSV, -1, False, False)
 
             If Err.Number <> 0 Then
                 myExistFile = False
@@ -506,17 +506,17 @@ Module FileModule
             ' The stage section starts at 225 = 129 + PATCfgLen; each position is the previous one
             ' plus its field size, e.g. lORGOffset at 227 takes 4 bytes, so iLSMode(0) starts at
             ' 231.
-            FileGet(CInt(myfile), rStageCfg.iORGMode, 225)
-            FileGet(CInt(myfile), rStageCfg.lORGOffset, 227)
-            FileGet(CInt(myfile), rStageCfg.iLSMode(0), 231)
-            FileGet(CInt(myfile), rStageCfg.iLSMode(1), 233)
-            FileGet(CInt(myfile), rStageCfg.bDirMode, 235)
-            FileGet(CInt(myfile), rStageCfg.iSplitMode, 237)
-            FileGet(CInt(myfile), rStageCfg.iRunCurrent, 239)
-            FileGet(CInt(myfile), rStageCfg.iStopCurrent, 241)
-            FileGet(CInt(myfile), rStageCfg.iChgTime, 243)
-            FileGet(CInt(myfile), rStageCfg.bStageMode, 245)
-            FileGet(CInt(myfile), rStageCfg.cRSV, 247, False, False)
+            FileGet(myfile, rStageCfg.iORGMode, 225)
+            FileGet(myfile, rStageCfg.lORGOffset, 227)
+            FileGet(myfile, rStageCfg.iLSMode(0), 231)
+            FileGet(myfile, rStageCfg.iLSMode(1), 233)
+            FileGet(myfile, rStageCfg.bDirMode, 235)
+            FileGet(myfile, rStageCfg.iSplitMode, 237)
+            FileGet(myfile, rStageCfg.iRunCurrent, 239)
+            FileGet(myfile, rStageCfg.iStopCurrent, 241)
+            FileGet(myfile, rStageCfg.iChgTime, 243)
+            FileGet(myfile, rStageCfg.bStageMode, 245)
+            FileGet(myfile, rStageCfg.cRSV, 247, False, False)
 
             If Err.Number <> 0 Then
                 myExistFile = False
@@ -573,7 +573,7 @@ Module FileModule
         End If
 
         'ファイルクローズ
-        FileClose(CInt(myfile))
+        FileClose(myfile)
 
         If Err.Number <> 0 Then
             Err.Clear()
