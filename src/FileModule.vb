@@ -77,7 +77,7 @@ Module FileModule
         On Error Resume Next
         'エラーチェック用
         Dim myfile As Integer
-        Dim myExistFile As Boolean
+        Dim bRet As Boolean
         Dim i As Integer
         Dim st As String
         Dim lLen As Long
@@ -127,9 +127,9 @@ Module FileModule
 
         'ファイルオープン
         myfile = FreeFile()
-        ' myExistFile is the go-ahead flag: it turns False when the user declines or any step
+        ' bRet is the go-ahead flag: it turns False when the user declines or any step
         ' fails, later steps are then skipped, and its final value is returned.
-        myExistFile = True
+        bRet = True
         Err.Clear()
         ' FileLen serves only as an existence probe: an error means there is no file, so the write
         ' goes ahead without asking, and Err is cleared so that error does not trip the later
@@ -141,29 +141,29 @@ Module FileModule
             '上書き確認
             If iLangMode = 0 Then
                 If MsgBox("設定ファイルが既に存在します。上書きしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "GSC-01設定ファイル書込") = MsgBoxResult.No Then
-                    myExistFile = False
+                    bRet = False
                 End If
             Else
                 If MsgBox("Already config file. Over write ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Store GSC-01 config file") = MsgBoxResult.No Then
-                    myExistFile = False
+                    bRet = False
                 End If
             End If
         End If
 
-        If myExistFile Then
+        If bRet Then
             FileOpen(myfile, sSysFileName, OpenMode.Binary, OpenAccess.Write, OpenShare.Default)
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
         'ヘッダー
-        If myExistFile Then
-            Dim cnt As Byte
-            cnt = 0
+        If bRet Then
+            Dim cPad As Byte
+            cPad = 0
             FilePut(myfile, rHeader.sIDMsg, 1)
-            ' A single zero byte follows the ID; LoadPatFile reads it into cnt and discards it.
-            FilePut(myfile, cnt)
+            ' A single zero byte follows the ID; LoadPatFile reads it into cPad and discards it.
+            FilePut(myfile, cPad)
             FilePut(myfile, rHeader.dCreateDate)
             FilePut(myfile, rHeader.dUpDate)
             FilePut(myfile, rHeader.iVerMaj)
@@ -172,12 +172,12 @@ Module FileModule
             FilePut(myfile, rHeader.sComment)
             FilePut(myfile, rHeader.cRSV)
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
         'PAT ac
-        If myExistFile Then
+        If bRet Then
             FilePut(myfile, rPATCfg.lPATDefSpeedMin)
             FilePut(myfile, rPATCfg.lPATDefSpeedMax)
             FilePut(myfile, rPATCfg.iPATDefSpeedTime)
@@ -200,11 +200,11 @@ Module FileModule
             FilePut(myfile, rPATCfg.iPATJDialPulse)
             FilePut(myfile, rPATCfg.cRSV)
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
-        If myExistFile Then
+        If bRet Then
             FilePut(myfile, rStageCfg.iORGMode)
             FilePut(myfile, rStageCfg.lORGOffset)
             ' The whole array goes out in one call, so iLSMode must hold exactly two elements to
@@ -221,13 +221,13 @@ Module FileModule
 
             FilePut(myfile, rStageCfg.cRSV)
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
         ' Declining the overwrite leaves Err at zero, so that path returns False with no message;
         ' only a failed open or write shows Err.Description.
-        If Not myExistFile And Err.Number <> 0 Then
+        If Not bRet And Err.Number <> 0 Then
             If iLangMode = 0 Then
                 MsgBox(Err.Description, MsgBoxStyle.Critical, "GSC-01設定ファイル書込")
             Else
@@ -242,7 +242,7 @@ Module FileModule
             Err.Clear()
         End If
 
-        Return (myExistFile)
+        Return bRet
 
     End Function
 
@@ -267,23 +267,23 @@ Module FileModule
         End If
         Call StoreParam()
 
-        Dim myExistFile As Boolean
+        Dim bRet As Boolean
         'ファイルオープン
         Dim myfile As Integer
         myfile = FreeFile()
-        myExistFile = True
+        bRet = True
 
         'ファイルオープン
         FileOpen(myfile, sSysFileName, OpenMode.Binary, OpenAccess.Write, OpenShare.Default)
         If Err.Number <> 0 Then
-            myExistFile = False
+            bRet = False
         End If
 
-        If myExistFile Then
-            Dim cnt As Byte
-            cnt = 0
+        If bRet Then
+            Dim cPad As Byte
+            cPad = 0
             FilePut(myfile, rHeader.sIDMsg, 1)
-            FilePut(myfile, cnt)
+            FilePut(myfile, cPad)
             FilePut(myfile, rHeader.dCreateDate)
             FilePut(myfile, rHeader.dUpDate)
             FilePut(myfile, rHeader.iVerMaj)
@@ -292,12 +292,12 @@ Module FileModule
             FilePut(myfile, rHeader.sComment)
             FilePut(myfile, rHeader.cRSV)
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
         'PAT
-        If myExistFile Then
+        If bRet Then
             FilePut(myfile, rPATCfg.lPATDefSpeedMin)
             FilePut(myfile, rPATCfg.lPATDefSpeedMax)
             FilePut(myfile, rPATCfg.iPATDefSpeedTime)
@@ -318,12 +318,12 @@ Module FileModule
             FilePut(myfile, rPATCfg.iPATJDialPulse)
             FilePut(myfile, rPATCfg.cRSV)
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
         'Stage
-        If myExistFile Then
+        If bRet Then
             FilePut(myfile, rStageCfg.iORGMode)
             FilePut(myfile, rStageCfg.lORGOffset)
             FilePut(myfile, rStageCfg.iLSMode)
@@ -335,11 +335,11 @@ Module FileModule
             FilePut(myfile, rStageCfg.bStageMode)
             FilePut(myfile, rStageCfg.cRSV)
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
-        If Not myExistFile And Err.Number <> 0 Then
+        If Not bRet And Err.Number <> 0 Then
             If iLangMode = 0 Then
                 MsgBox(Err.Description, MsgBoxStyle.Critical, "GSC-01設定ファイル書込")
             Else
@@ -354,7 +354,7 @@ Module FileModule
             Err.Clear()
         End If
 
-        Return (myExistFile)
+        Return bRet
     End Function
 
     ''' <summary>
@@ -409,7 +409,7 @@ Module FileModule
         '読込エラーの場合 False を返す
         On Error Resume Next
 
-        Dim myExistFile As Boolean
+        Dim bRet As Boolean
         'ファイルオープン
         Dim myfile As Integer
         myfile = FreeFile()
@@ -417,29 +417,29 @@ Module FileModule
         'ファイルオープン
         FileOpen(myfile, sSysFileName, OpenMode.Input, OpenAccess.Read, OpenShare.Default)
         If Err.Number <> 0 Then
-            myExistFile = False
+            bRet = False
         Else
             'ファイルクローズ
             FileClose(myfile)
-            myExistFile = True
+            bRet = True
         End If
 
-        If myExistFile Then
+        If bRet Then
             FileOpen(myfile, sSysFileName, OpenMode.Binary, OpenAccess.Read, OpenShare.Default)
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
-        If myExistFile Then
+        If bRet Then
             Dim st As String
-            Dim cnt As Byte
+            Dim cPad As Byte
 
-            cnt = 0
+            cPad = 0
             ' False, False reads the array as fixed size with no descriptor, filling exactly its
             ' current length from position 1.
             FileGet(myfile, rHeader.sIDMsg, 1, False, False)
-            FileGet(myfile, cnt, 7)
+            FileGet(myfile, cPad, 7)
             FileGet(myfile, rHeader.dCreateDate, 8)
             FileGet(myfile, rHeader.dUpDate, 16)
             FileGet(myfile, rHeader.iVerMaj, 24)
@@ -450,10 +450,10 @@ Module FileModule
             FileGet(myfile, rHeader.cRSV, -1, False, False)
 
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
 
-            If myExistFile Then
+            If bRet Then
                 st = ""
                 For i As Integer = 0 To 4
                     st = st & Chr(rHeader.sIDMsg(i))
@@ -465,13 +465,13 @@ Module FileModule
                     Else
                         MsgBox("Not GSC-01 config file, Cannot loaded.", MsgBoxStyle.Critical, "Load GSC-01 config file")
                     End If
-                    myExistFile = False
+                    bRet = False
                 End If
             End If
 
         End If
 
-        If myExistFile Then
+        If bRet Then
             ' Position 129 is 1 + HeaderLen, as positions are 1-based; the reads after it take no
             ' position and follow in write order: three speed sets of 4+4+2 bytes (30), nine
             ' 2-byte fields (18), then 48 reserved bytes, 96 in all.
@@ -498,11 +498,11 @@ Module FileModule
             FileGet(myfile, rPATCfg.cRSV, -1, False, False)
 
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
-        If myExistFile Then
+        If bRet Then
             ' The stage section starts at 225 = 129 + PATCfgLen; each position is the previous one
             ' plus its field size, e.g. lORGOffset at 227 takes 4 bytes, so iLSMode(0) starts at
             ' 231.
@@ -519,12 +519,12 @@ Module FileModule
             FileGet(myfile, rStageCfg.cRSV, 247, False, False)
 
             If Err.Number <> 0 Then
-                myExistFile = False
+                bRet = False
             End If
         End If
 
         'バッファクラスの内容をわかりやすいよう移し変える
-        If myExistFile Then
+        If bRet Then
             '  PAT
             lPATDefSpeedMin = rPATCfg.lPATDefSpeedMin
             lPATDefSpeedMax = rPATCfg.lPATDefSpeedMax
@@ -579,7 +579,7 @@ Module FileModule
             Err.Clear()
         End If
 
-        Return (myExistFile)
+        Return bRet
 
     End Function
 
