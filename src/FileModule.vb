@@ -139,7 +139,7 @@ Module FileModule
             Err.Clear()
         Else
             '上書き確認
-            If iLangMode = 0 Then
+            If iLangMode = ENUM_LANG_JPN Then
                 If MsgBox("設定ファイルが既に存在します。上書きしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "GSC-01設定ファイル書込") = MsgBoxResult.No Then
                     bRet = False
                 End If
@@ -228,7 +228,7 @@ Module FileModule
         ' Declining the overwrite leaves Err at zero, so that path returns False with no message;
         ' only a failed open or write shows Err.Description.
         If Not bRet And Err.Number <> 0 Then
-            If iLangMode = 0 Then
+            If iLangMode = ENUM_LANG_JPN Then
                 MsgBox(Err.Description, MsgBoxStyle.Critical, "GSC-01設定ファイル書込")
             Else
                 MsgBox(Err.Description, MsgBoxStyle.Critical, "Store GSC-01 config file")
@@ -340,7 +340,7 @@ Module FileModule
         End If
 
         If Not bRet And Err.Number <> 0 Then
-            If iLangMode = 0 Then
+            If iLangMode = ENUM_LANG_JPN Then
                 MsgBox(Err.Description, MsgBoxStyle.Critical, "GSC-01設定ファイル書込")
             Else
                 MsgBox(Err.Description, MsgBoxStyle.Critical, "Store GSC-01 config file")
@@ -460,7 +460,7 @@ Module FileModule
                 Next i
                 'ファイルチェック
                 If st <> "GSC01" Then
-                    If iLangMode = 0 Then
+                    If iLangMode = ENUM_LANG_JPN Then
                         MsgBox("GSC-01の設定ファイルではありません。", MsgBoxStyle.Critical, "GSC-01設定ファイル読込")
                     Else
                         MsgBox("Not GSC-01 config file, Cannot loaded.", MsgBoxStyle.Critical, "Load GSC-01 config file")
@@ -475,7 +475,7 @@ Module FileModule
             ' Position 129 is 1 + HeaderLen, as positions are 1-based; the reads after it take no
             ' position and follow in write order: three speed sets of 4+4+2 bytes (30), nine
             ' 2-byte fields (18), then 48 reserved bytes, 96 in all.
-            FileGet(myfile, rPATCfg.lPATDefSpeedMin, 129)
+            FileGet(myfile, rPATCfg.lPATDefSpeedMin, 1 + HeaderLen)
             FileGet(myfile, rPATCfg.lPATDefSpeedMax)
             FileGet(myfile, rPATCfg.iPATDefSpeedTime)
             FileGet(myfile, rPATCfg.lPATORGSpeedMin)
@@ -506,7 +506,7 @@ Module FileModule
             ' The stage section starts at 225 = 129 + PATCfgLen; each position is the previous one
             ' plus its field size, e.g. lORGOffset at 227 takes 4 bytes, so iLSMode(0) starts at
             ' 231.
-            FileGet(myfile, rStageCfg.iORGMode, 225)
+            FileGet(myfile, rStageCfg.iORGMode, 1 + HeaderLen + PATCfgLen)
             FileGet(myfile, rStageCfg.lORGOffset, 227)
             FileGet(myfile, rStageCfg.iLSMode(0), 231)
             FileGet(myfile, rStageCfg.iLSMode(1), 233)
@@ -564,7 +564,7 @@ Module FileModule
             bPATStageMode = rStageCfg.bStageMode
         Else
             If Err.Number <> 0 Then
-                If iLangMode = 0 Then
+                If iLangMode = ENUM_LANG_JPN Then
                     MsgBox(Err.Description, MsgBoxStyle.Critical, "GSC-01設定ファイル読込")
                 Else
                     MsgBox(Err.Description, MsgBoxStyle.Critical, "Load GSC-01 config file")

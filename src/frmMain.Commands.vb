@@ -636,8 +636,7 @@ Partial Public Class frmMain
             Else '英語
                 iMsgRet = MsgBox("Store Config data ?", MsgBoxStyle.YesNo, "GSC-01 LINK")
             End If
-            ' 6 is the Yes result of a Yes/No message box.
-            If iMsgRet = 6 Then  '押下されたボタンを返す
+            If iMsgRet = MsgBoxResult.Yes Then  '押下されたボタンを返す
                 bMsgRet = True
             Else
                 bMsgRet = False
