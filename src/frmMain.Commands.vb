@@ -463,9 +463,7 @@ Partial Public Class frmMain
         Dim ret As Boolean
         '接続・切断処理
         '接続中？
-        ret = SerialPort1.IsOpen()
-        ' The branch is chosen by bPATValid, not by the port. The IsOpen result above is
-        ' overwritten before it is read.
+        ' The branch is chosen by bPATValid, not by the port.
         If Not bPATValid Then '非接続中
             'シリアル通信のオープン
             ret = OpenCom()

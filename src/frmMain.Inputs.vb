@@ -385,18 +385,12 @@ NumberError:
 	End Sub
 	
 	Private Sub MotorCmd_3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MotorCmd_3.Click
-		Dim bAvailable As Boolean
-		
-		bAvailable = False
 		' The text converts implicitly to the integer fields; reformatting then shows the stored
 		' value, so "0350" becomes "350".
 		iPATMotRun = MotorInfo_0.Text
 		iPATMotStop = MotorInfo_1.Text
-		bAvailable = True
 		
-		If bAvailable = True Then
-			MotorInfo_0.Text = Format(iPATMotRun, "##0")
-			MotorInfo_1.Text = Format(iPATMotStop, "##0")
-		End If
+		MotorInfo_0.Text = Format(iPATMotRun, "##0")
+		MotorInfo_1.Text = Format(iPATMotStop, "##0")
 	End Sub
 End Class
